@@ -45,6 +45,11 @@ Public Class CrashForm
             'until 50000 is reached
         Loop Until intLoop = 50000
 
+        pen1.Dispose()
+        pen2.Dispose()
+        pen3.Dispose()
+        pen4.Dispose()
+
         MessageBox.Show("The System Crashed, your computer is unharmed, however the program needs to be closed to repair itself. Your output has been saved in a file called 'CrashCollection.txt'.", "System Crash", MessageBoxButtons.OK)
     End Sub
 
